@@ -1,0 +1,51 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Private WithEvents RadioButton31 As RadioButton
+    Private WithEvents Label_param_FrqStopFast As Label
+    Private WithEvents RadioButton32 As RadioButton
+    Private WithEvents RadioButton33 As RadioButton
+    Private WithEvents RadioButton34 As RadioButton
+    Private WithEvents txtStopFreqFast As TextBox
+    Private WithEvents Label10 As Label
+    Private WithEvents GroupBox_SweepsList As GroupBox
+    Private WithEvents RadioButton_infiniteList As RadioButton
+    Private WithEvents TextBox_numOfLists As TextBox
+    Private WithEvents GroupBox_DwellList As GroupBox
+    Private WithEvents Label_param_dwellTimeList As Label
+    Private WithEvents RadioButton35 As RadioButton
+    Private WithEvents RadioButton36 As RadioButton
+    Private WithEvents RadioButton37 As RadioButton
+    Private WithEvents TextBox_DwellTimeList As TextBox
+    Private WithEvents GroupBoxListSet As GroupBox
+    Private WithEvents Label15 As Label
+    Private WithEvents Label_List As Label
+    Private WithEvents Label3 As Label
+    Private WithEvents TextBox_Points As TextBox
+    Private WithEvents GroupBox3 As GroupBox
+    Private WithEvents Label_param_dwellTimeNorm As Label
+    Private WithEvents RadioButton1 As RadioButton
+    Private WithEvents RadioButton2 As RadioButton
+    Private WithEvents RadioButton3 As RadioButton
+    Private WithEvents TextBox_DwellTimeNorm As TextBox
+    Private WithEvents GroupBox16 As GroupBox
+    Private WithEvents RadioButton_infiniteNorm As RadioButton
+    Private WithEvents TextBox_numOfSweepsNorm As TextBox
+    Private WithEvents GroupBox15 As GroupBox
+    Private WithEvents RadioButton21 As RadioButton
+    Private WithEvents Label_param_FrqStepNorm As Label
+    Private WithEvents Label4 As Label
+    Private WithEvents RadioButton12 As RadioButton
+    Private WithEvents RadioButton13 As RadioButton
+    Private WithEvents RadioButton14 As RadioButton
+    Private WithEvents RadioButton15 As RadioButton
+    Private WithEvents txtFreqStep As TextBox
+    Private WithEvents GroupBox13 As GroupBox
+    Private WithEvents Label_PointsNorm As Label
+    Private WithEvents Label_param_FrqStartNorm As Label
+    Private WithEvents RadioButton8 As RadioButton
+    Private WithEvents RadioButton9 As RadioButton
+    Private WithEvents RadioButton10 As RadioButton
+    Private WithEvents RadioButton11 As RadioButton
+    Private WithEvents txtStartFreqNorm As TextBox
+End Class
