@@ -301,7 +301,6 @@ Partial Class MainForm
         Me.SerialPort1.BaudRate = 115200
         Me.SerialPort1.PortName = "COM2"
         Me.SerialPort1.ReadBufferSize = 10000
-        Me.SerialPort1.ReceivedBytesThreshold = 1000
         '
         'Timer_ComPort
         '

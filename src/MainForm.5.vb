@@ -7,13 +7,6 @@ Partial Public Class MainForm
     Private Const MLVS_FOLDER As String = "C:\MLVS\"
     Private Const MLVS_CFG As String = "E:\MLVS\MLVS-0520\src\config.h"
     Private Const MLVS_VER As String = "C:\MLVS\FW.txt"
-    Private Const FOLDER_DBG As String = "E:\MLVS\MLVS-0520\Debug\"
-    Private Const FILE_SERC As String = "E:\MLVS\MLVS-0520\Debug\MLVS-0520.srec"
-    Private Const FILE_SREC0 As String = "E:\MLVS\MLVS-0520\Debug\FILE0000.srec"
-    Private Const FILE_SREC1 As String = "E:\MLVS\MLVS-0520\Debug\FILE0001.srec"
-    Private Const FILE_SREC2 As String = "E:\MLVS\MLVS-0520\Debug\FILE0002.srec"
-    Private Const FILE_ZIP_DBG As String = "E:\MLVS\MLVS-0520\Debug\FILE0000.srec.gz"
-    Private Const FILE_ZIP_APP As String = "C:\MLVS\FILE0000.srec.gz"
 
 #Region "Str cmd"
     '行为 cmd_str cmd_value
@@ -211,20 +204,20 @@ Partial Public Class MainForm
     Function splitSrecFile() As String
         Dim sDir As String
         Dim sFiles() As String
-        DecompressFile(MLVS_FOLDER, "FILE0000.srec")
+        DecompressFile(SOLLATIX_FOLDER, "FILE0000.srec")
         ' The packed file is the version, "#"+CR, the first image, "#"+CR, then the second image,
         ' as written by saveSrecInOneFile. So index 0 is the version, and indexes 1 and 2 are the
         ' two images.
-        sFiles = Split(System.IO.File.ReadAllText("C:\MLVS\FILE0000.srec"), "#" & vbCr)
+        sFiles = Split(System.IO.File.ReadAllText("C:\SOLLATIX\FILE0000.srec"), "#" & vbCr)
         ' Only the image for the bank not currently in use is kept. The unpacked whole file is
         ' deleted next.
         sDir = getAvailibleFile(getAvailibleAddr(sFiles(1), sFiles(2)))
-        sDir = MLVS_FOLDER & sDir & ".srec"
-        System.IO.File.Delete("C:\MLVS\FILE0000.srec")
-        If sDir = "C:\MLVS\FILE0001.srec" Then
+        sDir = SOLLATIX_FOLDER & sDir & ".srec"
+        System.IO.File.Delete("C:\SOLLATIX\FILE0000.srec")
+        If sDir = "C:\SOLLATIX\FILE0001.srec" Then
             System.IO.File.WriteAllText(sDir, sFiles(1))
         End If
-        If sDir = "C:\MLVS\FILE0002.srec" Then
+        If sDir = "C:\SOLLATIX\FILE0002.srec" Then
             System.IO.File.WriteAllText(sDir, sFiles(2))
         End If
 
@@ -263,8 +256,8 @@ Partial Public Class MainForm
         fwInCfg = updateCfg()
 
         ' FW.txt always holds only the latest version string.
-        If System.IO.File.Exists(MLVS_VER) Then System.IO.File.Delete(MLVS_VER)
-        System.IO.File.WriteAllText(MLVS_VER, fwInCfg)
+        If System.IO.File.Exists(SOLLATIX_VER) Then System.IO.File.Delete(SOLLATIX_VER)
+        System.IO.File.WriteAllText(SOLLATIX_VER, fwInCfg)
         Return fwInCfg
     End Function
 #End Region
@@ -302,9 +295,9 @@ Partial Public Class MainForm
     End Sub
 
     Function updateCfg() As String
-        If System.IO.File.Exists(MLVS_CFG) Then
+        If System.IO.File.Exists(SOLLATIX_CFG) Then
             Dim str As String
-            str = System.IO.File.ReadAllText(MLVS_CFG)
+            str = System.IO.File.ReadAllText(SOLLATIX_CFG)
             ' If "#define FW_VER" or a later "0" is missing, IndexOf returns -1 and Substring
             ' throws. The version is the 10 characters that start 4 past that first "0".
             str = str.Substring(str.IndexOf("#define FW_VER"))
@@ -387,8 +380,8 @@ Partial Public Class MainForm
 
 #Region "SCRIPT"
     Private Sub Button_ScriptRead_Click(sender As Object, e As System.EventArgs) Handles Button_ScriptRead.Click
-        If File.Exists(MLVS_FOLDER & Tx_SCRIPT) Then
-            System.Diagnostics.Process.Start(MLVS_FOLDER & Tx_SCRIPT)
+        If File.Exists(SOLLATIX_FOLDER & Tx_SCRIPT) Then
+            System.Diagnostics.Process.Start(SOLLATIX_FOLDER & Tx_SCRIPT)
         End If
 
     End Sub
@@ -405,7 +398,7 @@ Partial Public Class MainForm
     Sub deleteScriptFile()
         ' Every process named notepad is ended, not only the one showing the script.
         killApp("notepad")
-        System.IO.File.Delete(MLVS_FOLDER & Tx_SCRIPT)
+        System.IO.File.Delete(SOLLATIX_FOLDER & Tx_SCRIPT)
     End Sub
 
     Private Sub Button_ScriptStop_Click(sender As Object, e As System.EventArgs) Handles Button_ScriptDelete.Click
@@ -414,7 +407,7 @@ Partial Public Class MainForm
 
     Sub scriptFileCreat()
         Dim str As String
-        str = MLVS_FOLDER & Tx_SCRIPT
+        str = SOLLATIX_FOLDER & Tx_SCRIPT
         If Not System.IO.File.Exists(str) Then
             System.IO.File.Create(str)
         End If
