@@ -219,9 +219,9 @@ Partial Public Class MainForm
         setFrq()
         label_cmd_Rx.Text = ""
         ' Power state is marked off before the command goes out and on after it.
-        If ComboBox_SCPI.Text.IndexOf("POWEROFF") > 0 Then setPowerState(False)
+        If ComboBox_SCPI.Text.IndexOf("POWEROFF") >= 0 Then setPowerState(False)
         txCmd(ComboBox_SCPI.Text)
-        If ComboBox_SCPI.Text.IndexOf("POWERON") > 0 Then setPowerState(True)
+        If ComboBox_SCPI.Text.IndexOf("POWERON") >= 0 Then setPowerState(True)
         If ComboBox_SCPI.Text = "ST" Then updateRdNovo()
 
     End Sub

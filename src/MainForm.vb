@@ -152,16 +152,16 @@ Partial Public Class MainForm
     Public Function checkPort() As Boolean
         Try
             Dim val As String
-            ' The reply must start with SOLLATIX_APP. A reply shorter than four characters makes
+            ' The reply must start with SOLLATIX_APP. A reply shorter than SOLLATIX_APP makes
             ' Substring throw, and the catch then skips the second try and returns False.
             Threading.Thread.Sleep(500)
             val = txCmdRet("R0")
-            If val.Substring(0, 4) = SOLLATIX_APP Then
+            If val.Substring(0, SOLLATIX_APP.Length) = SOLLATIX_APP Then
                 Return True
             End If
             Threading.Thread.Sleep(500)
             val = txCmdRet("R0")
-            If val.Substring(0, 4) = SOLLATIX_APP Then
+            If val.Substring(0, SOLLATIX_APP.Length) = SOLLATIX_APP Then
                 Return True
             End If
         Catch ex As Exception
