@@ -485,9 +485,10 @@ Partial Public Class MainForm
             sender.Items.Clear()
             For Each foundFile As String In My.Computer.FileSystem.GetFiles(SOLLATIX_FOLDER)
                 ' Matches the extension anywhere after the first character, so names like
-                ' "x.csv.bak" are listed too.
+                ' "x.csv.bak" are listed too. Only the name is kept, whatever form of the folder's
+                ' path the listing gives.
                 If foundFile.IndexOf(fileType) > 0 Then
-                    foundFile = foundFile.Replace(SOLLATIX_FOLDER, "")
+                    foundFile = Path.GetFileName(foundFile).Replace(SOLLATIX_FOLDER, "")
                     sender.Items.Add(foundFile)
                 End If
             Next
