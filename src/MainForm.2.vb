@@ -199,7 +199,6 @@ Partial Public Class MainForm
     End Sub
     Public Sub setFrq()
         setNewFrq()
-        textBox_Frq.BackColor = Color.White
         lockStatus(txCmdRet("?"))
 
     End Sub

@@ -22,7 +22,7 @@ cd "$run"
 if [ "${1:-}" = test ]; then
   dotnet build -nologo -v q "$root/tests/VectorSweep.Tests.vbproj" -o "$run/tests"
   runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
-  LD_PRELOAD="$run/ptyserial.so" mono "$runner" tests/VectorSweep.Tests.dll -parallel none
+  LD_PRELOAD="$run/ptyserial.so" mono "$runner" tests/VectorSweep.Tests.dll -parallel none -noshadow
   exit
 fi
 bash "$root/stubs/start.sh" module &
