@@ -226,7 +226,7 @@ Partial Public Class MainForm
 
     Sub renameSrecFile(ByVal fileDst As String)
         deletecFile(FOLDER_DBG & fileDst)
-        My.Computer.FileSystem.RenameFile(FILE_SERC, fileDst)
+        System.IO.File.Move(FILE_SERC, FOLDER_DBG & fileDst)
     End Sub
 
     Function srecFileRd() As String
@@ -323,13 +323,7 @@ Partial Public Class MainForm
 
 #Region "GZIP"
     Sub CompressFile(ByVal dirpath As String, ByVal fileName As String)
-        Dim di As New DirectoryInfo(dirpath)
-        For Each fi As FileInfo In di.GetFiles()
-            If fi.Name = fileName Then
-                Compress(fi)
-            End If
-
-        Next
+        Compress(New FileInfo(dirpath & fileName))
         System.IO.File.Delete(fileName)
     End Sub
 

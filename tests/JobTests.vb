@@ -286,4 +286,26 @@ Public Class JobTests
             Assert.False(rig.Form.SerialPort1.IsOpen)
         End Using
     End Sub
+    <Fact>
+    Public Sub FirmwarePackaging_FilesBuildOutputByAddressAndPacks()
+        Const CFG = "E:\SOLLATIX\SOLLATIX-0520\src\config.h", BUILD = "E:\SOLLATIX\SOLLATIX-0520\Debug\SOLLATIX-0520.srec"
+        Directory.SetCurrentDirectory(Path.GetDirectoryName(Path.GetDirectoryName(GetType(Rig).Assembly.Location)))
+        File.WriteAllText(CFG, "#define FW_VER ""05202019120101""")
+        Try
+            Using rig As New Rig()
+                Assert.True(rig.Form.CheckBox_debug.Visible)
+                File.WriteAllText(BUILD, Image("200"))
+                Assert.True(rig.Wait(Function() Not File.Exists(BUILD)))
+                File.WriteAllText(BUILD, Image("300"))
+                Assert.True(rig.Wait(Function() File.Exists("C:\SOLLATIX\FILE0000.srec.gz")))
+                Using r As New StreamReader(New GZipStream(File.OpenRead("C:\SOLLATIX\FILE0000.srec.gz"), CompressionMode.Decompress))
+                    Assert.Equal("2019120101#" & vbCr & Image("200") & "#" & vbCr & Image("300"), r.ReadToEnd())
+                End Using
+                Assert.Equal("2019120101", File.ReadAllText("C:\SOLLATIX\FW.txt"))
+            End Using
+        Finally
+            File.Delete(CFG)
+            File.Delete("C:\SOLLATIX\FILE0000.srec.gz")
+        End Try
+    End Sub
 End Class
