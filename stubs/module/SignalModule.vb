@@ -109,6 +109,7 @@ Module SignalModule
         ElseIf c.Contains("START") Then
             Start(CInt(Val(c.Substring(c.IndexOf("START") + 5))))
         ElseIf c.Contains("STOP") Then
+            Present()
             running = False
         End If
         Return Nothing
