@@ -8,7 +8,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub Start_MakesTheListFromTheTemplate()
-        Directory.SetCurrentDirectory(Path.GetDirectoryName(Path.GetDirectoryName(GetType(Rig).Assembly.Location)))
+        Rig.InRunFolder()
         File.Delete("C:\SOLLATIX\List.csv")
         Using rig As New Rig(False)
             Assert.Equal(File.ReadAllText("List.csv"), File.ReadAllText("C:\SOLLATIX\List.csv"))
@@ -289,7 +289,7 @@ Public Class JobTests
     <Fact>
     Public Sub FirmwarePackaging_FilesBuildOutputByAddressAndPacks()
         Const CFG = "E:\SOLLATIX\SOLLATIX-0520\src\config.h", BUILD = "E:\SOLLATIX\SOLLATIX-0520\Debug\SOLLATIX-0520.srec"
-        Directory.SetCurrentDirectory(Path.GetDirectoryName(Path.GetDirectoryName(GetType(Rig).Assembly.Location)))
+        Rig.InRunFolder()
         File.WriteAllText(CFG, "#define FW_VER ""05202019120101""")
         Try
             Using rig As New Rig()

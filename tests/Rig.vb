@@ -16,13 +16,18 @@ Public Class Rig
     Private ReadOnly standIn As Process
 
     Public Sub New(Optional connect As Boolean = True)
-        Directory.SetCurrentDirectory(Path.GetDirectoryName(Path.GetDirectoryName(GetType(Rig).Assembly.Location)))
+        InRunFolder()
         File.Delete("module.log")
         standIn = Process.Start(New ProcessStartInfo("bash", "../stubs/start.sh module") With {.UseShellExecute = False})
         Wait(Function() File.Exists("COM3"), 10000)
         Form = New MainForm()
         Form.Show()
         If connect Then Assert.True(Wait(Function() Form.cboComPort.Text = "COM3" AndAlso Ctl(Of Label)("Label_Model").Text <> "", 20000), "no connection")
+    End Sub
+
+    ''' <summary>Makes the run folder (where the test assembly's folder lies) the working folder.</summary>
+    Public Shared Sub InRunFolder()
+        Directory.SetCurrentDirectory(Path.GetDirectoryName(Path.GetDirectoryName(GetType(Rig).Assembly.Location)))
     End Sub
 
     ''' <summary>Pumps the form's messages (its timers) until the condition holds.</summary>
