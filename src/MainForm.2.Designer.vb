@@ -428,7 +428,6 @@ Partial Class MainForm
         'ToolTip1
         '
         Me.ToolTip1.Active = false
-        Me.ToolTip1.AutomaticDelay = 0
         Me.ToolTip1.IsBalloon = true
         Me.ToolTip1.ShowAlways = true
         Me.ToolTip1.UseFading = false

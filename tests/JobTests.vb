@@ -271,8 +271,14 @@ Public Class JobTests
     <Fact>
     Public Sub ToolTipsAndAuthorLabel()
         Using rig As New Rig(False)
+            Dim tip As Control = Nothing
+            AddHandler rig.Form.ToolTip1.Popup, Sub(s, e) tip = e.AssociatedControl
+            rig.Click("Button_FactoryRestore", "OnMouseEnter")
+            Assert.False(rig.Wait(Function() tip IsNot Nothing, 1500))
+            rig.Click("Button_FactoryRestore", "OnMouseLeave")
             rig.Click("CheckBox_enToolTip")
-            Assert.True(rig.Form.ToolTip1.Active)
+            rig.Click("Button_FactoryRestore", "OnMouseEnter")
+            Assert.True(rig.Wait(Function() tip Is rig.Ctl(Of Control)("Button_FactoryRestore"), 2000))
             rig.Click("PictureBox1", "OnDoubleClick")
             Assert.True(rig.Ctl(Of Label)("Label_name").Visible)
         End Using
