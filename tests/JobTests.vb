@@ -244,17 +244,25 @@ Public Class JobTests
         End Using
     End Sub
 
-    ''' <summary>A package as the packaging job writes it: version, then the 200K and 300K images.</summary>
+    ''' <summary>One firmware image for the bank at 200K or 300K.</summary>
     Public Shared Function Image(bank As String) As String
         Return "S00600004844521B" & vbCrLf & "S214" & bank & "0000102030405060708090A0B0C0D0E0F1C2" & vbCrLf & "S804" & bank & "000DB" & vbCrLf
     End Function
 
+    ''' <summary>A package as the packaging job writes it: version, then the 200K and 300K images.</summary>
+    Public Shared ReadOnly Package As String = "2019120101#" & vbCr & Image("200") & "#" & vbCr & Image("300")
+
+    ''' <summary>Puts the package where the download job looks for it.</summary>
+    Public Shared Sub WritePackage()
+        Using gz As New GZipStream(File.Create("C:\SOLLATIX\FILE0000.srec.gz"), CompressionMode.Compress), w As New StreamWriter(gz)
+            w.Write(Package)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub FirmwareDownload_SendsTheImageForTheFreeBank()
         Using rig As New Rig()
-            Using gz As New GZipStream(File.Create("C:\SOLLATIX\FILE0000.srec.gz"), CompressionMode.Compress), w As New StreamWriter(gz)
-                w.Write("2019120101#" & vbCr & Image("200") & "#" & vbCr & Image("300"))
-            End Using
+            WritePackage()
             Assert.True(rig.Wait(Function() rig.Form.CheckBox_FW_Download.Visible))
             rig.Click("CheckBox_FW_Download")
             Assert.True(rig.Wait(Function() rig.Text("Label_FW_Upgrade") = "FW Upgrade completed !"))
@@ -305,7 +313,7 @@ Public Class JobTests
                 File.WriteAllText(BUILD, Image("300"))
                 Assert.True(rig.Wait(Function() File.Exists("C:\SOLLATIX\FILE0000.srec.gz")))
                 Using r As New StreamReader(New GZipStream(File.OpenRead("C:\SOLLATIX\FILE0000.srec.gz"), CompressionMode.Decompress))
-                    Assert.Equal("2019120101#" & vbCr & Image("200") & "#" & vbCr & Image("300"), r.ReadToEnd())
+                    Assert.Equal(Package, r.ReadToEnd())
                 End Using
                 Assert.Equal("2019120101", File.ReadAllText("C:\SOLLATIX\FW.txt"))
             End Using

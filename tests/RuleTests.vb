@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.IO.Compression
 Imports Xunit
 
 ''' <summary>The rules, branches and error paths that the jobs rest on.</summary>
@@ -127,9 +126,7 @@ Public Class RuleTests
             rig.Form.setTxData(">")
             Assert.True(rig.Got(">"))
             Assert.Equal("200", rig.Form.getAvailibleAddr(JobTests.Image("200"), JobTests.Image("300")))
-            Using gz As New GZipStream(File.Create("C:\SOLLATIX\FILE0000.srec.gz"), CompressionMode.Compress), w As New StreamWriter(gz)
-                w.Write("2019120101#" & vbCr & JobTests.Image("200") & "#" & vbCr & JobTests.Image("300"))
-            End Using
+            JobTests.WritePackage()
             Assert.Equal("C:\SOLLATIX\FILE0001.srec", rig.Form.splitSrecFile())
             Assert.Equal(JobTests.Image("200"), File.ReadAllText("C:\SOLLATIX\FILE0001.srec"))
             Assert.Equal("200K FILE0001", rig.Text("Label_FileProg"))
