@@ -192,7 +192,10 @@ Partial Public Class MainForm
         If (checkPort() = True) Then
             Return setPort(comFlag, INIT_PORT)
         End If
-        comFlag = False
+        ' A port that opens but does not answer is closed again, and the next call tries the next
+        ' port.
+        comFlag = closePort()
+        INIT_PORT += 1
         Return False
     End Function
 

@@ -6,11 +6,12 @@
 # runs the program there on $DISPLAY and ends the stand-in when the program closes.
 #   stubs/start.sh         the program
 #   stubs/start.sh test    the tests, in the same folder with the same preload
-#   stubs/start.sh module  only the stand-in on COM3 in the working folder (the tests use it)
+#   stubs/start.sh module [COMn]  only the stand-in, on COM3 or the port named, in the
+#                                 working folder (the tests use it)
 set -eu
 if [ "${1:-}" = module ]; then
   unset LD_PRELOAD
-  exec socat pty,link=COM3,raw,echo=0 EXEC:"mono module/SignalModule.exe" 2>>module.log
+  exec socat pty,link=${2:-COM3},raw,echo=0 EXEC:"mono module/SignalModule.exe" 2>>module.log
 fi
 root=$(cd "$(dirname "$0")/.." && pwd)
 run="$root/run"

@@ -21,6 +21,15 @@ Public Class JobTests
             Assert.Equal("R0", rig.Sent()(0))
             Assert.Equal(Color.YellowGreen, rig.Form.ButtonCom.BackColor)
         End Using
+        ' A port that opens but never answers is closed again, and the scan goes on to the module.
+        Dim silent As New ProcessStartInfo("socat", "pty,link=COM3,raw,echo=0 EXEC:""sleep 60""") With {.UseShellExecute = False}
+        silent.EnvironmentVariables.Remove("LD_PRELOAD")
+        File.Delete("COM3")
+        Dim quiet = Process.Start(silent)
+        Using rig As New Rig(False, "COM4")
+            Assert.True(rig.Wait(Function() rig.Form.cboComPort.Text = "COM4" AndAlso rig.Text("Label_Model") <> "", 20000))
+        End Using
+        quiet.Kill()
     End Sub
 
     <Fact>

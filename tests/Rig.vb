@@ -15,14 +15,15 @@ Public Class Rig
     Public ReadOnly Form As MainForm
     Private ReadOnly standIn As Process
 
-    Public Sub New(Optional connect As Boolean = True)
+    Public Sub New(Optional connect As Boolean = True, Optional port As String = "COM3")
         InRunFolder()
         File.Delete("module.log")
-        standIn = Process.Start(New ProcessStartInfo("bash", "../stubs/start.sh module") With {.UseShellExecute = False})
-        Wait(Function() File.Exists("COM3"), 10000)
+        File.Delete(port)
+        standIn = Process.Start(New ProcessStartInfo("bash", "../stubs/start.sh module " & port) With {.UseShellExecute = False})
+        Wait(Function() File.Exists(port), 10000)
         Form = New MainForm()
         Form.Show()
-        If connect Then Assert.True(Wait(Function() Form.cboComPort.Text = "COM3" AndAlso Ctl(Of Label)("Label_Model").Text <> "", 20000), "no connection")
+        If connect Then Assert.True(Wait(Function() Form.cboComPort.Text = port AndAlso Ctl(Of Label)("Label_Model").Text <> "", 20000), "no connection")
     End Sub
 
     ''' <summary>Makes the run folder (where the test assembly's folder lies) the working folder.</summary>
