@@ -10,7 +10,7 @@ Module Protocol
     Public Function CalcChecksumTx(ByVal str As String) As Byte
         Dim strBytes As Byte() = Encoding.UTF8.GetBytes(str)
         Dim checkSum As Byte = 0
-        For i = 0 To str.Length - 1
+        For i = 0 To strBytes.Length - 1
             checkSum = checkSum Xor strBytes(i)
         Next
 
@@ -20,15 +20,15 @@ Module Protocol
     Public Function CalcChecksum(ByVal str As String) As Byte
         Dim strBytes As Byte() = Encoding.UTF8.GetBytes(str)
         Dim checkSum As Byte = 0
-        For i = 0 To str.Length - 1
+        For i = 0 To strBytes.Length - 1
             checkSum = checkSum Xor strBytes(i)
             If checkSum = 0 Then
                 Return checkSum
             End If
         Next
-        ' Returns 0 as soon as any running XOR prefix reaches zero, otherwise 1, so the result is
-        ' a flag rather than the XOR value: "AA" gives 0.
-        Return &H1
+        ' Returns 0 as soon as any running XOR prefix reaches zero, otherwise the XOR of all the
+        ' bytes: "AA" gives 0 and "AB" gives 3.
+        Return checkSum
     End Function
 
     Public Function TxProtocol(ByVal strTx As String) As String

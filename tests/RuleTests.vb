@@ -15,6 +15,7 @@ Public Class RuleTests
         Assert.Equal(2, Protocol.RxData("BC", rx))
         Assert.Equal("ABC", rx)
         Assert.Equal({-1, -1, -1, -1, 0}, Enumerable.Range(0, 5).Select(Function(i) Protocol.RxData("", rx)))
+        Assert.Equal(CByte(3), Protocol.CalcChecksum("AB"))
     End Sub
 
     <Fact>
