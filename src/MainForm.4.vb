@@ -227,11 +227,12 @@ Partial Public Class MainForm
     Private Sub Timer_Script_Tick(sender As Object, e As EventArgs) Handles Timer_Script.Tick
         Dim str As String
         ' The timer is switched off on the tick that sends index LengthLines-1, so the last kept
-        ' line is still sent.
+        ' line is still sent. With no kept line nothing is sent.
         If indexLine >= LengthLines - 1 Then
             Timer_Script.Enabled = False
             Timer_Idle.Enabled = True
         End If
+        If indexLine >= LengthLines Then Exit Sub
         str = arrayScript(indexLine)
         setTxData(str)
         ComboBox_cmdLog.Items.Add(str)

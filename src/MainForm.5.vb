@@ -403,7 +403,7 @@ Partial Public Class MainForm
         Dim str As String
         str = SOLLATIX_FOLDER & Tx_SCRIPT
         If Not System.IO.File.Exists(str) Then
-            System.IO.File.Create(str)
+            System.IO.File.Create(str).Close()
         End If
     End Sub
 

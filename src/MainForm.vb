@@ -305,9 +305,10 @@ Partial Public Class MainForm
 
     Public Function checkPortActive() As Boolean
         Try
-            ' Reads and drops whatever is waiting on the port. It returns False only when reading
-            ' or parsing throws, for example when the port has been closed.
-            Dim str As String = SerialPort1.ReadExisting()
+            ' Only asks how much is waiting and reads nothing, so that RxProc still gets it. It
+            ' returns False only when that throws, for example when the port has been closed.
+            Dim waiting As Integer = SerialPort1.BytesToRead
+            Dim str As String = ""
             Dim c As String = ""
             Protocol.RxData(str, c)
             Return True

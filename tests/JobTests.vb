@@ -241,7 +241,7 @@ Public Class JobTests
     <Fact>
     Public Sub Script_SendsItsLinesOnePerTick()
         Using rig As New Rig()
-            File.WriteAllText("C:\SOLLATIX\SCRIPT.txt", "/1): F900" & vbCrLf & "1): F1300" & vbCrLf & "no marker" & vbCrLf & "2): F1400" & vbCrLf)
+            File.WriteAllText("C:\SOLLATIX\SCRIPT.txt", "0): R61" & vbCrLf & "/1): F900" & vbCrLf & "1): F1300" & vbCrLf & "no marker" & vbCrLf & "2): F1400" & vbCrLf)
             rig.Click("GroupBox_Sweep", "OnDoubleClick")
             Assert.True(rig.Ctl(Of GroupBox)("GroupBox_CTRL").Visible)
             rig.Click("CheckBox_Script")
@@ -250,6 +250,14 @@ Public Class JobTests
             Dim sent = rig.Sent()
             Assert.DoesNotContain("F900", sent)
             Assert.InRange(Array.IndexOf(sent, "F1300"), 0, Array.IndexOf(sent, "F1400"))
+            Assert.True(rig.Wait(Function() rig.Form.ComboBox_cmd_Rx.Items.Contains("70")))
+            File.WriteAllText("C:\SOLLATIX\SCRIPT.txt", "F1700" & vbCrLf)
+            rig.Click("CheckBox_Script")
+            Assert.False(rig.Wait(Function() rig.Sent().Contains("F1700"), 1500))
+            rig.Click("CheckBox_ScriptRecord")
+            rig.Form.setTxData("F1500")
+            Assert.True(rig.Got("F1500"))
+            Assert.Contains("F1500", File.ReadAllLines("C:\SOLLATIX\Tx_Script.txt"))
         End Using
     End Sub
 
