@@ -89,15 +89,15 @@ Partial Public Class MainForm
 
             Catch ex As Exception
                 ' Falls back to creating an empty file when the template cannot be copied.
-                File.Create(str)
+                File.Create(str).Close()
             End Try
         End If
     End Sub
     Private Sub Timer_list_Tick(sender As Object, e As EventArgs) Handles Timer_list.Tick
         Try
             GroupBox_listUpload.Enabled = False
-            ' Timer_list is disabled inside setListCmd and re-enabled only on a True return. If an
-            ' exception is swallowed here, the upload simply halts.
+            ' Timer_list is disabled inside setListCmd and re-enabled only on a True return. A line
+            ' that can't be sent ends the upload below with the controls given back and a message.
             Do Until setListCmd(True) = True
                 ' Disabling GroupBox_App is the abort signal for an upload in progress.
                 If GroupBox_App.Enabled = False Then
@@ -107,7 +107,9 @@ Partial Public Class MainForm
                 Thread.Sleep(1)
             Loop
         Catch ex As Exception
-
+            stopListUpload()
+            GroupBox_listUpload.Enabled = True
+            MsgBox("List line " + (listIndex + 1).ToString() + " was not sent: " + ex.Message)
         End Try
     End Sub
 
@@ -149,7 +151,8 @@ Partial Public Class MainForm
             Timer_list.Enabled = True
         Catch ex As Exception
             ' Any read failure is reported this way, for example when the file is locked by an
-            ' editor.
+            ' editor, and idle polling and the sweep controls come back.
+            stopListUpload()
             MsgBox(filePath + " is Open! Please Save and close the file")
         End Try
 

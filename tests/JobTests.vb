@@ -201,6 +201,16 @@ Public Class JobTests
             Dim sent = rig.Sent().SkipWhile(Function(c) Not c.StartsWith("LIST:PVEC")).ToArray()
             Assert.Equal({"LIST:PVEC1,1100MHz,0,5mS,_,_,F", "LIST:PVEC2,1.2GHz,0,5mS,_,_,F", "LIST:PVEC3,1300000kHz,0,5mS,_,_,F", "LIST:SAV", "LIST:PVEC:RUN3"}, sent)
             Assert.True(rig.Wait(Function() rig.Text("Label_Frq") = "1300.000000000MHz"))
+            ' A line short of fields, or a file that can't be read, stops with a message and gives
+            ' the controls back.
+            File.WriteAllText("C:\SOLLATIX\Bad.csv", "Point,Frequency,Unit,Dwell,Unit" & vbCrLf & "1,1100,MHz,5,mS" & vbCrLf & "2,1200" & vbCrLf)
+            rig.Form.ComboBox_listEdit.Text = "Bad.csv"
+            Assert.NotNull(rig.Message(Sub() rig.Click("CheckBox_saveRAM")))
+            Assert.True(rig.Ctl(Of GroupBox)("GroupBox_listUpload").Enabled)
+            Assert.True(rig.Form.GroupBox_SweepCtrl.Enabled AndAlso rig.Form.Timer_Idle.Enabled)
+            rig.Form.ComboBox_listEdit.Text = "Missing.csv"
+            Assert.NotNull(rig.Message(Sub() rig.Click("CheckBox_saveRAM")))
+            Assert.True(rig.Form.GroupBox_SweepCtrl.Enabled AndAlso rig.Form.Timer_Idle.Enabled)
         End Using
     End Sub
 

@@ -67,6 +67,23 @@ Public Class Rig
         GetType(Control).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ctl(Of Control)(name), {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Does what the user does and closes the message box that it brings up; gives that
+    ''' box's caption, or Nothing when none came up.</summary>
+    Public Function Message(action As Action) As String
+        Dim shown As String = Nothing
+        Using closer As New System.Windows.Forms.Timer With {.Interval = 100}
+            AddHandler closer.Tick, Sub()
+                                        For Each f As Form In Application.OpenForms
+                                            If f IsNot Form Then shown = f.Text : f.Close() : Exit For
+                                        Next
+                                    End Sub
+            closer.Start()
+            action()
+            Wait(Function() shown IsNot Nothing, 5000)
+        End Using
+        Return shown
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Form.Close()
         Form.Dispose()
