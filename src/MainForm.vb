@@ -576,11 +576,8 @@ Partial Public Class MainForm
             Com_Tx = False
             Dim str As String = txCmdRet("STAT?")
             Dim decVal As UInteger = CUInt("&H" & str)
-            ' Division here is floating-point and CByte rounds half to even, so n is non-zero for
-            ' any status of 65 or more, not only when bit 7 is set: 64 gives 0.5, which rounds to
-            ' 0, and 65 gives about 0.51, which rounds to 1. A status of 32704 or more rounds past
-            ' 255 and CByte throws.
-            Dim n As Byte = CByte(decVal / (128))
+            ' n is non-zero exactly when bit 7 (&H80) of the status is set.
+            Dim n As Byte = CByte(decVal And &H80)
             If (n > 0) Then
                 ButtonCom.BackColor = Color.Yellow
             Else
@@ -597,10 +594,9 @@ Partial Public Class MainForm
         Dim n As Byte
 
 
-        ' Same rounding as in getAckState. 32 gives 0.5, which rounds to 0, and 33 rounds to 1, so
-        ' sweep mode is taken for any status of 33 or more. A status of 16352 or more throws.
-        ' sweepsMode is only ever set here, never cleared.
-        n = CByte(decVal / (64))
+        ' Sweep mode is taken when bit 6 (&H40) of the status is set. sweepsMode is only ever set
+        ' here, never cleared.
+        n = CByte(decVal And &H40)
         If (n > 0) Then
             sweepsMode = True
             sweepModePowerOn(True)

@@ -66,6 +66,7 @@ Public Class JobTests
             Assert.True(rig.Got("POWEROFF"))
             Assert.True(rig.Wait(Function() rig.Text("Label_Frq") = "RF Module OFF"))
             Assert.True(rig.Ctl(Of Label)("Label_PowerOn").Visible)
+            Assert.False(rig.Form.getState())
             rig.Click("ButtonCom")
             Assert.True(rig.Got("POWERON"))
             Assert.True(rig.Wait(Function() rig.Text("Label_Frq") = FRQ))
