@@ -65,7 +65,7 @@ Partial Public Class MainForm
     ''' minute and second.
     ''' </summary>
     Public Function getDateStr() As String
-        Dim timeStr() As String = Split(DateTime.Now.ToString("MM/dd/yyyy HH:mm:ss").Replace("/", " ").Replace("\", " ").Replace(":", " "), " ")
+        Dim timeStr() As String = Split(DateTime.Now.ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture).Replace("/", " ").Replace("\", " ").Replace(":", " "), " ")
         Dim str As String = timeStr(2) + CInt(timeStr(0)).ToString("0#") + CInt(timeStr(1)).ToString("0#") + CInt(timeStr(3)).ToString("0#") + CInt(timeStr(4)).ToString("0#") + CInt(timeStr(5)).ToString("0#")
         Return str
     End Function

@@ -1,5 +1,7 @@
 Imports System.IO
+Imports System.Globalization
 Imports System.IO.Compression
+Imports System.Threading
 Imports Xunit
 
 ''' <summary>One test for each job of the main window, through the window as a user drives it.</summary>
@@ -292,7 +294,13 @@ Public Class JobTests
         Using rig As New Rig()
             WritePackage()
             Assert.True(rig.Wait(Function() rig.Form.CheckBox_FW_Download.Visible))
-            rig.Click("CheckBox_FW_Download")
+            Dim culture = Thread.CurrentThread.CurrentCulture
+            Thread.CurrentThread.CurrentCulture = New CultureInfo("de-CH")
+            Try
+                rig.Click("CheckBox_FW_Download")
+            Finally
+                Thread.CurrentThread.CurrentCulture = culture
+            End Try
             Assert.True(rig.Wait(Function() rig.Text("Label_FW_Upgrade") = "FW Upgrade completed !"))
             Dim sent = rig.Sent().SkipWhile(Function(c) Not c.StartsWith("*")).ToArray()
             Assert.Matches("^\*\d{14}$", sent(0))
