@@ -66,7 +66,7 @@ Partial Public Class MainForm
     End Function
 
     Function checkValidCmd(sender As Object, str As String) As Boolean
-        If str.Length Mod 2 > 0 Then
+        If str.Length Mod 2 > 0 Or str = "" Then
             Return False
         End If
         Return True
@@ -83,8 +83,8 @@ Partial Public Class MainForm
             ' as it was.
             ComboBox_BIN_Tx.Text = str
             Button_SendBin.Enabled = checkValidCmd(sender, str)
-            ' checkWrCmd runs only after the even-length test passes on non-empty text, so the
-            ' Substring(0, 2) in it always has two characters.
+            ' checkWrCmd runs only after the even-length test passes on text that is not empty once
+            ' the spaces are gone, so the Substring(0, 2) in it always has two characters.
             If Button_SendBin.Enabled Then
                 Button_SendBin.Enabled = checkWrCmd(str)
             End If

@@ -265,9 +265,8 @@ Partial Public Class MainForm
     Public Function updateListBox(ByVal array() As String) As Boolean
         strRx = ""
         Try
-            ' Starts at index 1, so the first element of the split is never listed. For "A" CR LF
-            ' "B", after normalising, only "B" is added.
-            For i As Integer = 1 To array.Length - 1
+            ' Every element of the split is listed, so "A" CR LF "B" adds both.
+            For i As Integer = 0 To array.Length - 1
                 Dim str As String = array(i)
                 ListBoxRx.Items.Add(Protocol.setRxData(str))
             Next
@@ -460,7 +459,7 @@ Partial Public Class MainForm
             cmdB = cmdID + " "
             Select Case cmdID
                 Case "4A"
-                    cmdB += getBin(cmd, 0, 4) + " " + getBin(cmd, 4, 6) + cmd.Substring(10, 2) + " " + cmd.Substring(12, 4)
+                    cmdB += getBin(cmd, 0, 4) + " " + getBin(cmd, 4, 6) + cmd.Substring(20, 4) + " " + cmd.Substring(24, 4)
                 Case "15"
                     cmdB += getBin(cmd, 0, 2) + getBin(cmd, 2, 1)
                 Case "17"

@@ -99,6 +99,11 @@ Public Class RuleTests
             Assert.False(rig.Form.checkWrCmd("0C0102030405"))
             Assert.True(rig.Form.checkWrCmd("0E"))
             Assert.True(rig.Form.checkWrCmd("99ABCDEF"))
+            Assert.Equal("4A 01020304  05060708090A 0B0C 0D0E", rig.Form.encodeBinCmd("4A0102030405060708090A0B0C0D0E"))
+            rig.Form.ComboBox_BIN_Tx.Text = "   "
+            Assert.False(rig.Ctl(Of Button)("Button_SendBin").Enabled)
+            rig.Form.updateListBox({"[h.a.b.c.d.e]", "[h.f.g.h.i.j]"})
+            Assert.Equal({"a b c d e", "f g h i j"}, rig.Form.ListBoxRx.Items.Cast(Of String))
         End Using
     End Sub
 
