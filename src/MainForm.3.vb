@@ -211,7 +211,7 @@ Partial Public Class MainForm
         End Try
     End Sub
     Public Sub checkValidSweep()
-        txtFreqStep.BackColor = Color.WhiteSmoke
+        txtFreqPoints.BackColor = Color.WhiteSmoke
         If RadioButton_Norm.Checked Then checkValidSweep_Norm()
         If RadioButton_Fast.Checked Then checkValidSweep_Fast()
     End Sub

@@ -324,7 +324,7 @@ Partial Public Class MainForm
 #Region "GZIP"
     Sub CompressFile(ByVal dirpath As String, ByVal fileName As String)
         Compress(New FileInfo(dirpath & fileName))
-        System.IO.File.Delete(fileName)
+        System.IO.File.Delete(dirpath & fileName)
     End Sub
 
     Sub DecompressFile(ByVal dirpath As String, ByVal fileName As String)

@@ -635,7 +635,7 @@ Partial Public Class MainForm
         If Not (fw1 = fw3) Then
             Label_New_FW.Text = "FW:" + fw3
         End If
-        Label_New_FW.Text &= " (2nd Ver.)"
+        Label_New_FW.Text = Label_New_FW.Text.Replace(" (2nd Ver.)", "") & " (2nd Ver.)"
         Label_FW.Visible = True
         Label_New_FW.Visible = True
 
