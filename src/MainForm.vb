@@ -307,9 +307,6 @@ Partial Public Class MainForm
             ' Only asks how much is waiting and reads nothing, so that RxProc still gets it. It
             ' returns False only when that throws, for example when the port has been closed.
             Dim waiting As Integer = SerialPort1.BytesToRead
-            Dim str As String = ""
-            Dim c As String = ""
-            Protocol.RxData(str, c)
             Return True
         Catch ex As Exception
         End Try
