@@ -302,6 +302,7 @@ Public Class JobTests
                 Thread.CurrentThread.CurrentCulture = culture
             End Try
             Assert.True(rig.Wait(Function() rig.Text("Label_FW_Upgrade") = "FW Upgrade completed !"))
+            Assert.True(rig.Got("=S804300000DB"))
             Dim sent = rig.Sent().SkipWhile(Function(c) Not c.StartsWith("*")).ToArray()
             Assert.Matches("^\*\d{14}$", sent(0))
             Assert.Equal(Image("300").Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(l) "=" & l), sent.Skip(1).Take(3))
