@@ -74,7 +74,7 @@ Public Class Rig
         Using closer As New System.Windows.Forms.Timer With {.Interval = 100}
             AddHandler closer.Tick, Sub()
                                         For Each f As Form In Application.OpenForms
-                                            If f IsNot Form Then shown = f.Text : f.Close() : Exit For
+                                            If Not TypeOf f Is MainForm Then shown = f.Text : f.Close() : Exit For
                                         Next
                                     End Sub
             closer.Start()
