@@ -16,7 +16,7 @@ Partial Public Class MainForm
     ''' SPI and serial modes are exclusive. The COM timers and port picker are off while SPI is
     ''' checked, and BIN mode follows the SPI box.
     ''' </summary>
-    Private Sub CheckBox_SPI_Tx_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_SPI_Tx.Click
+    Private Sub CheckBox_SPI_Tx_Click(sender As Object, e As EventArgs) Handles CheckBox_SPI_Tx.Click
         Timer_ComPort.Enabled = Not CheckBox_SPI_Tx.Checked
         Timer_Idle.Enabled = Not CheckBox_SPI_Tx.Checked
         cboComPort.Visible = Not CheckBox_SPI_Tx.Checked
@@ -186,7 +186,7 @@ Partial Public Class MainForm
         Return txCmd(str)
     End Function
 
-    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button_RstSynth.Click
+    Private Sub Button_RstSynth_Click(sender As Object, e As EventArgs) Handles Button_RstSynth.Click
         txCmd("*RST")
     End Sub
     Public Sub setNewFrq()
@@ -202,15 +202,15 @@ Partial Public Class MainForm
         lockStatus(txCmdRet("?"))
 
     End Sub
-    Private Sub Button5_Click_1(sender As Object, e As EventArgs) Handles textBox_Frq.Click, Button_send_FRQ.Click
+    Private Sub Button_send_FRQ_Click(sender As Object, e As EventArgs) Handles textBox_Frq.Click, Button_send_FRQ.Click
         setFrq()
     End Sub
 
-    Private Sub textBox_Frq_TextChanged(sender As Object, e As EventArgs) Handles textBox_Frq.Click
+    Private Sub textBox_Frq_Click(sender As Object, e As EventArgs) Handles textBox_Frq.Click
 
     End Sub
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles ComboBox_SCPI.Click
+    Private Sub ComboBox_SCPI_Click(sender As Object, e As EventArgs) Handles ComboBox_SCPI.Click
         label_cmd_Rx.Visible = True
     End Sub
 
@@ -282,12 +282,12 @@ Partial Public Class MainForm
         txCmd("*SAV " + getUserDef)
     End Sub
 
-    Private Sub Button_restore_Click(sender As Object, e As EventArgs) Handles Button_Recall.Click
+    Private Sub Button_Recall_Click(sender As Object, e As EventArgs) Handles Button_Recall.Click
         txCmd("*RCL " + getUserDef)
         updateSrcRef()
     End Sub
 
-    Private Sub Button4_Click_1(sender As Object, e As EventArgs) Handles Button_FactoryRestore.Click
+    Private Sub Button_FactoryRestore_Click(sender As Object, e As EventArgs) Handles Button_FactoryRestore.Click
         txCmd("*RCL 0")
     End Sub
     Public Function dwellTimeList()
@@ -405,7 +405,7 @@ Partial Public Class MainForm
         sender.Text = ""
         sender.Items.Clear()
     End Sub
-    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button_Tx.Click
+    Private Sub Button_Tx_Click(sender As Object, e As EventArgs) Handles Button_Tx.Click
         txCmd(ComboBox_cmd_Tx.Text)
         updateCmd(ComboBox_cmd_Tx.Text)
     End Sub
@@ -424,7 +424,7 @@ Partial Public Class MainForm
         End Try
 
     End Sub
-    Private Sub TextBox_R1_TextChanged(sender As Object, e As MouseEventArgs) Handles TextBox_addr_NOVO.MouseWheel
+    Private Sub TextBox_addr_NOVO_MouseWheel(sender As Object, e As MouseEventArgs) Handles TextBox_addr_NOVO.MouseWheel
         sender.text = checkVal(e.Delta, sender.text).ToString
         readCfg(sender)
     End Sub
@@ -434,7 +434,7 @@ Partial Public Class MainForm
         readCfg(sender)
     End Sub
 
-    Private Sub Button5_Click_2(sender As Object, e As EventArgs) Handles Button_Script.Click
+    Private Sub Button_Script_Click(sender As Object, e As EventArgs) Handles Button_Script.Click
         Timer_Idle.Enabled = False
         ' Each line is sent separately, and empty lines are skipped by txCmd. Timer_Idle is left
         ' disabled afterwards.
@@ -501,7 +501,7 @@ Partial Public Class MainForm
     ''' All three buttons are cleared before the sender is checked, so exactly one unit stays
     ''' selected.
     ''' </summary>
-    Private Sub RadioButton_DweelList(sender As Object, e As EventArgs) Handles RadioButton35.Click, RadioButton36.Click, RadioButton37.Click
+    Private Sub RadioButton_DwellList(sender As Object, e As EventArgs) Handles RadioButton35.Click, RadioButton36.Click, RadioButton37.Click
         RadioButton35.Checked = False
         RadioButton36.Checked = False
         RadioButton37.Checked = False
@@ -510,7 +510,7 @@ Partial Public Class MainForm
             setSweepStop()
     End Sub
 
-    Private Sub RadioButton_DweelNorm(sender As Object, e As EventArgs) Handles RadioButton1.Click, RadioButton2.Click, RadioButton3.Click
+    Private Sub RadioButton_DwellNorm(sender As Object, e As EventArgs) Handles RadioButton1.Click, RadioButton2.Click, RadioButton3.Click
         sender.Checked = True
         RadioButton1.Checked = False
         RadioButton2.Checked = False
@@ -519,7 +519,7 @@ Partial Public Class MainForm
             updateDwellTimeNorm(sender)
             setSweepStop()
     End Sub
-    Private Sub RadioButton_DweelFast(sender As Object, e As EventArgs) Handles RadioButton16.Click, RadioButton17.Click, RadioButton18.Click
+    Private Sub RadioButton_DwellFast(sender As Object, e As EventArgs) Handles RadioButton16.Click, RadioButton17.Click, RadioButton18.Click
         RadioButton16.Checked = False
         RadioButton17.Checked = False
         RadioButton18.Checked = False
@@ -527,7 +527,7 @@ Partial Public Class MainForm
             updateDwellTimeFast(sender)
             setSweepStop()
     End Sub
-    Private Sub RadioButton13_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton21.Click, RadioButton12.Click, RadioButton13.Click, RadioButton14.Click, RadioButton15.Click
+    Private Sub RadioButton_FrqStepNorm(sender As Object, e As EventArgs) Handles RadioButton21.Click, RadioButton12.Click, RadioButton13.Click, RadioButton14.Click, RadioButton15.Click
         RadioButton21.Checked = False
         RadioButton13.Checked = False
         RadioButton14.Checked = False
@@ -537,7 +537,7 @@ Partial Public Class MainForm
         Label_param_FrqStepNorm.Text = sender.text
         setSweepStop()
     End Sub
-    Private Sub RadioButton4_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton7.Click, RadioButton4.Click, RadioButton5.Click, RadioButton6.Click
+    Private Sub RadioButton_FrqStopNorm(sender As Object, e As EventArgs) Handles RadioButton7.Click, RadioButton4.Click, RadioButton5.Click, RadioButton6.Click
         RadioButton4.Checked = False
         RadioButton5.Checked = False
         RadioButton6.Checked = False
@@ -547,7 +547,7 @@ Partial Public Class MainForm
         setSweepStop()
     End Sub
 
-    Private Sub RadioButton24_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton23.Click, RadioButton24.Click, RadioButton25.Click, RadioButton26.Click
+    Private Sub RadioButton_FrqSet(sender As Object, e As EventArgs) Handles RadioButton23.Click, RadioButton24.Click, RadioButton25.Click, RadioButton26.Click
         RadioButton24.Checked = False
         RadioButton25.Checked = False
         RadioButton26.Checked = False
@@ -557,7 +557,7 @@ Partial Public Class MainForm
         setSweepStop()
     End Sub
 
-    Private Sub RadioButton32_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton31.Click, RadioButton32.Click, RadioButton33.Click, RadioButton34.Click
+    Private Sub RadioButton_FrqStopFast(sender As Object, e As EventArgs) Handles RadioButton31.Click, RadioButton32.Click, RadioButton33.Click, RadioButton34.Click
         RadioButton32.Checked = False
         RadioButton33.Checked = False
         RadioButton34.Checked = False
@@ -567,7 +567,7 @@ Partial Public Class MainForm
         setSweepStop()
     End Sub
 
-    Private Sub RadioButton9_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton8.Click, RadioButton9.Click, RadioButton10.Click, RadioButton11.Click
+    Private Sub RadioButton_FrqStartNorm(sender As Object, e As EventArgs) Handles RadioButton8.Click, RadioButton9.Click, RadioButton10.Click, RadioButton11.Click
         RadioButton9.Checked = False
         RadioButton10.Checked = False
         RadioButton11.Checked = False
@@ -578,7 +578,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub RadioButton28_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton27.Click, RadioButton28.Click, RadioButton29.Click, RadioButton30.Click
+    Private Sub RadioButton_FrqStartFast(sender As Object, e As EventArgs) Handles RadioButton27.Click, RadioButton28.Click, RadioButton29.Click, RadioButton30.Click
         RadioButton28.Checked = False
         RadioButton29.Checked = False
         RadioButton30.Checked = False

@@ -84,7 +84,7 @@ Partial Public Class MainForm
     ''' Changing mode, trigger or direction always stops the sweep first. Choosing List also asks
     ''' the device to copy the list from flash to RAM.
     ''' </summary>
-    Private Sub RadioButton_SweepSop(sender As Object, e As EventArgs) Handles Button_Stop.Click, RadioButton_trigFull.Click, RadioButton_trigPoint.CheckedChanged, rdoSweepDownUp.Click, rdoSweepUpDown.Click, rdoSweepDn.Click, rdoSweepUp.Click, RadioButton_TrigHW.Click, RadioButton_TrigSW.Click, RadioButton_Fast.Click, RadioButton_Norm.Click, RadioButton_List.Click
+    Private Sub RadioButton_SweepStop(sender As Object, e As EventArgs) Handles Button_Stop.Click, RadioButton_trigFull.Click, RadioButton_trigPoint.CheckedChanged, rdoSweepDownUp.Click, rdoSweepUpDown.Click, rdoSweepDn.Click, rdoSweepUp.Click, RadioButton_TrigHW.Click, RadioButton_TrigSW.Click, RadioButton_Fast.Click, RadioButton_Norm.Click, RadioButton_List.Click
         SweepStop()
         If sender.name = "RadioButton_List" Then flash2RAM()
     End Sub
@@ -98,7 +98,7 @@ Partial Public Class MainForm
         sweepMode(RadioButton_Run.Checked)
     End Sub
 
-    Private Sub Button8_Click_1(sender As Object, e As EventArgs) Handles Button_Start.Click
+    Private Sub Button_Start_Click(sender As Object, e As EventArgs) Handles Button_Start.Click
         setStopColor()
         updateSender(sender)
         startRun()
@@ -137,22 +137,22 @@ Partial Public Class MainForm
             sender.text = "1"
         End Try
     End Sub
-    Private Sub Button_sendList_TextChange(sender As Object, e As MouseEventArgs) Handles Button_sendList.MouseWheel
+    Private Sub Button_sendList_MouseWheel(sender As Object, e As MouseEventArgs) Handles Button_sendList.MouseWheel
         ' Wheeling over the send button adjusts the point count, clamped to the list size.
         updateText_MouseWheel(TextBox_Points, e)
         TextBox_Points.Text = checkValidListPoint(TextBox_Points.Text)
     End Sub
-    Private Sub textBox_TextList(sender As Object, e As MouseEventArgs) Handles TextBox_Points.MouseWheel
+    Private Sub TextBox_Points_MouseWheel(sender As Object, e As MouseEventArgs) Handles TextBox_Points.MouseWheel
         updateText_MouseWheel(sender, e)
         sender.Text = checkValidListPoint(sender.Text)
 
     End Sub
 
-    Private Sub textBox_TextChange(sender As Object, e As MouseEventArgs) Handles TextBox_ListSave.MouseWheel, TextBox_DwellTimeFast.MouseWheel, TextBox_numOfSweepsFast.MouseWheel, txtFreqPoints.MouseWheel, TextBox_numOfLists.MouseWheel, TextBox_DwellTimeList.MouseWheel, TextBox_DwellTimeNorm.MouseWheel, TextBox_numOfSweepsNorm.MouseWheel
+    Private Sub textBox_MouseWheel(sender As Object, e As MouseEventArgs) Handles TextBox_ListSave.MouseWheel, TextBox_DwellTimeFast.MouseWheel, TextBox_numOfSweepsFast.MouseWheel, txtFreqPoints.MouseWheel, TextBox_numOfLists.MouseWheel, TextBox_DwellTimeList.MouseWheel, TextBox_DwellTimeNorm.MouseWheel, TextBox_numOfSweepsNorm.MouseWheel
         updateText_MouseWheel(sender, e)
     End Sub
 
-    Private Sub textBox_freqChange(sender As Object, e As MouseEventArgs) Handles textBox_Frq.MouseWheel, TextBox_FrqList.MouseWheel, txtStartFreqFast.MouseWheel, txtStopFreqFast.MouseWheel, txtFreqStep.MouseWheel, txtStartFreqNorm.MouseWheel, txtStopFreqNorm.MouseWheel
+    Private Sub textBox_freq_MouseWheel(sender As Object, e As MouseEventArgs) Handles textBox_Frq.MouseWheel, TextBox_FrqList.MouseWheel, txtStartFreqFast.MouseWheel, txtStopFreqFast.MouseWheel, txtFreqStep.MouseWheel, txtStartFreqNorm.MouseWheel, txtStopFreqNorm.MouseWheel
         updateText_MouseWheel(sender, e)
     End Sub
 
@@ -216,7 +216,7 @@ Partial Public Class MainForm
         If RadioButton_Fast.Checked Then checkValidSweep_Fast()
     End Sub
 
-    Private Sub RadioButton_Run_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton_Run.Click
+    Private Sub RadioButton_Run_Click(sender As Object, e As EventArgs) Handles RadioButton_Run.Click
         ' The flag starts as the inverse of the first state and flips on every click. This makes
         ' the radio button toggle on and off like a check box.
         Static flg As Boolean = Not RadioButton_Run.Checked
@@ -246,14 +246,14 @@ Partial Public Class MainForm
         End If
         sender2.visible = Not sender1.checked
     End Sub
-    Private Sub RadioButton_infiniteList_CheckedChanged_1(sender As Object, e As EventArgs) Handles RadioButton_infiniteList.Click
+    Private Sub RadioButton_infiniteList_Click(sender As Object, e As EventArgs) Handles RadioButton_infiniteList.Click
         updatdeinfinit(RadioButton_infiniteList, TextBox_numOfLists)
     End Sub
-    Private Sub RadioButton_infiniteNorm_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton_infiniteNorm.Click
+    Private Sub RadioButton_infiniteNorm_Click(sender As Object, e As EventArgs) Handles RadioButton_infiniteNorm.Click
         updatdeinfinit(RadioButton_infiniteNorm, TextBox_numOfSweepsNorm)
     End Sub
 
-    Private Sub RadioButton_infiniteFast_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton_infiniteFast.Click
+    Private Sub RadioButton_infiniteFast_Click(sender As Object, e As EventArgs) Handles RadioButton_infiniteFast.Click
         updatdeinfinit(RadioButton_infiniteFast, TextBox_numOfSweepsFast)
     End Sub
     Public Function ReadALine(ByVal File_Path As String, ByVal TotalLine As Integer, ByVal Line2Read As Integer) As String
@@ -271,16 +271,16 @@ Partial Public Class MainForm
         ComboBox_BIN_Tx.Text = ""
         ComboBox_BIN_Rx.Text = ""
     End Sub
-    Private Sub CheckBox1_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox_ClearLog.Click
+    Private Sub CheckBox_ClearLog_Click(sender As Object, e As EventArgs) Handles CheckBox_ClearLog.Click
         ' Acts as a momentary button: it clears the logs, then unchecks itself.
         If CheckBox_ClearLog.Checked Then clrLog()
         CheckBox_ClearLog.Checked = False
     End Sub
-    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_enToolTip.CheckedChanged
+    Private Sub CheckBox_enToolTip_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_enToolTip.CheckedChanged
         ToolTip1.Active = CheckBox_enToolTip.Checked
     End Sub
 
-    Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.DoubleClick
+    Private Sub PictureBox1_DoubleClick(sender As Object, e As EventArgs) Handles PictureBox1.DoubleClick
         Label_name.Visible = True
     End Sub
     Public Sub getTemp()
@@ -355,7 +355,7 @@ Partial Public Class MainForm
         If str = "INT" Then CheckBox_SrcInt.Checked = True
         If str = "EXT" Then CheckBox_SrcExt.Checked = True
     End Sub
-    Private Sub CheckBox_SrcExt_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_SrcExt.Click
+    Private Sub CheckBox_SrcExt_Click(sender As Object, e As EventArgs) Handles CheckBox_SrcExt.Click
         ' Unchecking is ignored. Checking one source clears the other.
         If sender.Checked = False Then Exit Sub
         CheckBox_SrcInt.Checked = False
@@ -363,7 +363,7 @@ Partial Public Class MainForm
         updateSrcRef()
     End Sub
 
-    Private Sub CheckBox_SrcInt_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_SrcInt.Click
+    Private Sub CheckBox_SrcInt_Click(sender As Object, e As EventArgs) Handles CheckBox_SrcInt.Click
         If sender.Checked = False Then Exit Sub
         CheckBox_SrcExt.Checked = False
         checkSrc("Int")
@@ -446,7 +446,7 @@ Partial Public Class MainForm
         End If
         CheckBox_AutoCopy.Checked = False
     End Sub
-    Private Sub CheckBox2_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox_AutoCopy.Click
+    Private Sub CheckBox_AutoCopy_Click(sender As Object, e As EventArgs) Handles CheckBox_AutoCopy.Click
         Dim str = "List:Copy:Auto:"
         If CheckBox_AutoCopy.Checked Then
             str += "YES"
@@ -458,13 +458,13 @@ Partial Public Class MainForm
         updateNOVO_info("22")
     End Sub
 
-    Private Sub CheckBox6_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox_RAM2FLASH.Click
+    Private Sub CheckBox_RAM2FLASH_Click(sender As Object, e As EventArgs) Handles CheckBox_RAM2FLASH.Click
         listCmdSave()
         CheckBox_RAM2FLASH.Checked = False
     End Sub
 
 
-    Private Sub Button13_Click(sender As Object, e As EventArgs) Handles Button_listProgManual.Click
+    Private Sub Button_listProgManual_Click(sender As Object, e As EventArgs) Handles Button_listProgManual.Click
         Dim str As String
         ' Sends index, frequency with its unit label appended directly, 0, then dwell time.
         str = "LIST:PVEC " + TextBox_Points.Text + "," + TextBox_FrqList.Text + Label_param_FrqSet.Text + ",0," + dwellTimeList()

@@ -35,7 +35,7 @@ Partial Public Class MainForm
         txCmd(strRun)
     End Sub
 
-    Private Sub TextBox_Points_TextChanged(sender As Object, e As EventArgs) Handles Button_sendList.Click, TextBox_Points.Click
+    Private Sub Button_sendList_Click(sender As Object, e As EventArgs) Handles Button_sendList.Click, TextBox_Points.Click
         Tx_ListRun()
     End Sub
 
@@ -113,7 +113,7 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub CheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_Edit.Click
+    Private Sub CheckBox_Edit_Click(sender As Object, e As EventArgs) Handles CheckBox_Edit.Click
         ' Used as a push button, so it is unchecked at once.
         CheckBox_Edit.Checked = False
         Try
@@ -158,7 +158,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub CheckBox_saveFLASH_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_saveRAM.Click, CheckBox_saveFLASH.Click
+    Private Sub CheckBox_saveFLASH_Click(sender As Object, e As EventArgs) Handles CheckBox_saveRAM.Click, CheckBox_saveFLASH.Click
         saveFile()
     End Sub
 
@@ -175,7 +175,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub CheckBox7_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_ScriptEdit.Click
+    Private Sub CheckBox_ScriptEdit_Click(sender As Object, e As EventArgs) Handles CheckBox_ScriptEdit.Click
         sender.Checked = False
         Dim path = fileScript
         Try
@@ -184,7 +184,7 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub CheckBox_Script_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_Script.Click
+    Private Sub CheckBox_Script_Click(sender As Object, e As EventArgs) Handles CheckBox_Script.Click
         If sender.Checked = False Then
             Exit Sub
         End If
@@ -347,18 +347,18 @@ Partial Public Class MainForm
         End If
 
     End Sub
-    Private Sub CheckBox_FW_Upgrade_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_FW_Download.Click
+    Private Sub CheckBox_FW_Download_Click(sender As Object, e As EventArgs) Handles CheckBox_FW_Download.Click
         If sender.Checked = True Then
             startDownload(splitSrecFile())
         End If
     End Sub
 
-    Private Sub CheckBox_FW_unGrade_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_Revert.Click
+    Private Sub CheckBox_Revert_Click(sender As Object, e As EventArgs) Handles CheckBox_Revert.Click
         setTxData(addPrCmd(">"))
         deletecFile(FILE_ZIP_APP)
     End Sub
 
-    Private Sub CheckBox_debug_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_debug.Click
+    Private Sub CheckBox_debug_Click(sender As Object, e As EventArgs) Handles CheckBox_debug.Click
         setTxData(addPrCmd("^"))
         CheckBox_Revert.Enabled = Not CheckBox_debug.Checked
     End Sub
@@ -614,7 +614,7 @@ Partial Public Class MainForm
         Return True
     End Function
 
-    Private Sub CheckBox2_CheckedChanged_2(sender As Object, e As EventArgs) Handles CheckBox_Hex.CheckedChanged
+    Private Sub CheckBox_Hex_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_Hex.CheckedChanged
         CheckBox_Hex.Text = "HEX-"
 
         If CheckBox_Hex.Checked = True Then
@@ -624,7 +624,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub CheckBox_BIN_En_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_BIN_Show.Click
+    Private Sub CheckBox_BIN_Show_Click(sender As Object, e As EventArgs) Handles CheckBox_BIN_Show.Click
         ComboBox_BIN_Tx.Text = ""
 
         If CheckBox_BIN_Show.Checked = True Then
@@ -674,7 +674,7 @@ Partial Public Class MainForm
         ' Idle polling, which sends its own queries, is paused while binary mode is on.
         Timer_Idle.Enabled = Not CheckBox_BIN.Checked
     End Sub
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button_StopBIN.Click
+    Private Sub Button_StopBIN_Click(sender As Object, e As EventArgs) Handles Button_StopBIN.Click
         If CheckBox_SPI_Tx.Checked = False Then
             setBIN(False)
         End If
@@ -694,7 +694,7 @@ Partial Public Class MainForm
         _cachedName = ComboBox_BIN_Tx.Text
     End Sub
 
-    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button_SendBin.Click
+    Private Sub Button_SendBin_Click(sender As Object, e As EventArgs) Handles Button_SendBin.Click
 
         Dim cmd As String
         Try

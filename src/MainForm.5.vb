@@ -72,7 +72,7 @@ Partial Public Class MainForm
         Return True
     End Function
 
-    Private Sub ComboBox_BIN_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles ComboBox_BIN_Tx.TextChanged
+    Private Sub ComboBox_BIN_Tx_TextChanged(sender As Object, e As System.EventArgs) Handles ComboBox_BIN_Tx.TextChanged
         If ComboBox_BIN_Tx.Text <> "" Then
             Dim str As String
             str = ComboBox_BIN_Tx.Text
@@ -99,22 +99,22 @@ Partial Public Class MainForm
 #End Region
 
 #Region "Edit"
-    Private Sub ComboBox_listEdit_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles ComboBox_listEdit.Click
+    Private Sub ComboBox_listEdit_Click(sender As Object, e As System.EventArgs) Handles ComboBox_listEdit.Click
         updateFiles(sender, ".csv")
     End Sub
 #End Region
 
 #Region "Get Focus"
-    Private Sub textBox_Frq_TextChanged_1(sender As Object, e As System.EventArgs) Handles textBox_Frq.MouseHover
+    Private Sub textBox_Frq_MouseHover(sender As Object, e As System.EventArgs) Handles textBox_Frq.MouseHover
         ' Hovering a field makes Enter press the matching send button.
         Me.AcceptButton = Button_send_FRQ
     End Sub
 
-    Private Sub ComboBox_SCPI_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles ComboBox_SCPI.MouseHover
+    Private Sub ComboBox_SCPI_MouseHover(sender As Object, e As System.EventArgs) Handles ComboBox_SCPI.MouseHover
         Me.AcceptButton = Button_SendSCPIcmd
     End Sub
 
-    Private Sub ComboBox_cmd_Tx_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles ComboBox_cmd_Tx.MouseHover
+    Private Sub ComboBox_cmd_Tx_MouseHover(sender As Object, e As System.EventArgs) Handles ComboBox_cmd_Tx.MouseHover
         Me.AcceptButton = Button_Tx
     End Sub
 #End Region
@@ -127,7 +127,7 @@ Partial Public Class MainForm
         Label_List.Text = txCmdRet("LIST:PVEC:Size?")
     End Sub
 
-    Private Sub GroupBox_Sweep_Enter(sender As Object, e As System.EventArgs) Handles GroupBox_Sweep.DoubleClick
+    Private Sub GroupBox_Sweep_DoubleClick(sender As Object, e As System.EventArgs) Handles GroupBox_Sweep.DoubleClick
         ' Double-clicking the sweep group toggles the control group.
         GroupBox_CTRL.Visible = Not GroupBox_CTRL.Visible
     End Sub
@@ -317,7 +317,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub Button4_Click_2(sender As Object, e As System.EventArgs) Handles Button4.Click
+    Private Sub Button4_Click(sender As Object, e As System.EventArgs) Handles Button4.Click
         setTxData("SR")
     End Sub
 
@@ -395,7 +395,7 @@ Partial Public Class MainForm
         System.IO.File.Delete(SOLLATIX_FOLDER & Tx_SCRIPT)
     End Sub
 
-    Private Sub Button_ScriptStop_Click(sender As Object, e As System.EventArgs) Handles Button_ScriptDelete.Click
+    Private Sub Button_ScriptDelete_Click(sender As Object, e As System.EventArgs) Handles Button_ScriptDelete.Click
         deleteScriptFile()
     End Sub
 
@@ -407,7 +407,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub CheckBox_ScriptRecord_CheckedChanged(sender As Object, e As System.EventArgs) Handles CheckBox_ScriptRecord.Click
+    Private Sub CheckBox_ScriptRecord_Click(sender As Object, e As System.EventArgs) Handles CheckBox_ScriptRecord.Click
         If CheckBox_ScriptRecord.Checked Then
             ' Checking the box always starts recording into a new empty script file.
             deleteScriptFile()

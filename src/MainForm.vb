@@ -217,7 +217,7 @@ Partial Public Class MainForm
         ButtonCom.Visible = True
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_ComPort.Tick
+    Private Sub Timer_ComPort_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_ComPort.Tick
         ' timerActive chooses between scanning for a port and polling the open one. timerFlag
         ' keeps the previous tick's state so that changes can be detected.
         Static timerActive As Boolean = False
@@ -398,7 +398,7 @@ Partial Public Class MainForm
     Private Sub ButtonCom_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonCom.Click
         powerCtrl()
     End Sub
-    Private Sub ButtonCom_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonCom.MouseEnter
+    Private Sub ButtonCom_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonCom.MouseEnter
         ButtonCom_flag = True
         ButtonCom.Visible = True
     End Sub
@@ -425,11 +425,11 @@ Partial Public Class MainForm
     ''' <summary>
     ''' Clicking any of the three lists clears all lists and the receive box.
     ''' </summary>
-    Private Sub ListBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBoxRx.Click, ListBoxTx.Click, ListBoxRxIn.Click
+    Private Sub ListBox_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBoxRx.Click, ListBoxTx.Click, ListBoxRxIn.Click
         clrAll()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_PortClose.Click
+    Private Sub Button_PortClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_PortClose.Click
         Timer_ComPort.Enabled = closePort()
         If (Timer_ComPort.Enabled = False) Then Button_PortClose.BackColor = Color.Red
     End Sub
@@ -471,7 +471,7 @@ Partial Public Class MainForm
         End Try
         Return cmdB
     End Function
-    Private Sub CheckBox_Demo_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_Help.Click
+    Private Sub CheckBox_Help_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_Help.Click
         Try
             System.Diagnostics.Process.Start(FILE_HELP_CMD)
         Catch ex As Exception
@@ -545,7 +545,7 @@ Partial Public Class MainForm
         TextBox_RdNovo.ForeColor = Color.Black
         clr_List()
     End Sub
-    Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_info.Click
+    Private Sub CheckBox_info_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_info.Click
         If (CheckBox_info.Checked = True) Then
             cfgInit_Clr()
 
