@@ -570,7 +570,7 @@ Partial Public Class MainForm
     End Function
 
     Function getFrq() As String
-        Static _cachedLabel As String = ""
+        Static lastFrq As String = ""
         If strPower = "POWEROFF" Then
             Label_Frq.Text = "RF Module OFF"
             Return ""
@@ -579,10 +579,10 @@ Partial Public Class MainForm
             ' The frequency is read again only when the label is empty or the form's foreground
             ' colour is not green. Otherwise the previous value is reused.
             If (Label_Frq.Text = "") Or Me.ForeColor <> Drawing.Color.Green Then
-                _cachedLabel = presentFrqNormal(txCmdRet("R16"))
+                lastFrq = presentFrqNormal(txCmdRet("R16"))
             End If
         End If
-        Return _cachedLabel
+        Return lastFrq
 
     End Function
     Function getSweepBusy() As String
@@ -595,10 +595,10 @@ Partial Public Class MainForm
             Return True
         End If
 
-        Static _cachedPath As String = ""
+        Static lastFrq As String = ""
         ' An unchanged frequency over 10 consecutive idle ticks triggers a busy query. A sweep
         ' that reports not busy is then stopped.
-        If _cachedPath = str Then
+        If lastFrq = str Then
             countSweepStart += 1
             If countSweepStart < 10 Then
                 Return True
@@ -610,7 +610,7 @@ Partial Public Class MainForm
                 sweepsMode = setSweepStop()
             End If
         End If
-        _cachedPath = str
+        lastFrq = str
         Return True
     End Function
 
@@ -683,15 +683,15 @@ Partial Public Class MainForm
     End Sub
 
     Sub updateBIN_Tx(cmd As String)
-        Static _cachedName As String = ""
+        Static lastBinTx As String = ""
 
         ' Only text that differs from the last sent text is added to the history, so repeats that
         ' are not consecutive still get added.
-        If _cachedName <> ComboBox_BIN_Tx.Text Then
+        If lastBinTx <> ComboBox_BIN_Tx.Text Then
             ComboBox_BIN_Tx.Items.Add(ComboBox_BIN_Tx.Text)
 
         End If
-        _cachedName = ComboBox_BIN_Tx.Text
+        lastBinTx = ComboBox_BIN_Tx.Text
     End Sub
 
     Private Sub Button_SendBin_Click(sender As Object, e As EventArgs) Handles Button_SendBin.Click
