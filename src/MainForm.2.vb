@@ -242,8 +242,7 @@ Partial Public Class MainForm
     ''' highlighted.
     ''' </summary>
     Public Function updateSender(sender As Object) As Boolean
-        Dim temp = sender.BackColor
-        If CType(temp, Color) = Color.GreenYellow Then
+        If CType(sender.BackColor, Color) = Color.GreenYellow Then
             sender.BackColor = Color.Transparent
             Return False
         End If

@@ -18,7 +18,6 @@ Partial Public Class MainForm
     End Sub
     Public Function updateSweep() As String
         Static str As String = ""
-        Dim strr As String = ""
         Dim strTemp = ""
         If RadioButton_List.Checked Then strTemp = txListMode()
         If RadioButton_Norm.Checked Then strTemp = txSweepMode("NORM", txtFreqStep.Text)
@@ -31,8 +30,7 @@ Partial Public Class MainForm
         ' The static str keeps the last built command. The log colour flips between green and
         ' black only when the command changes, so each edit is visibly marked.
         If str = strTemp Then
-            strr = strTemp
-            Return strr
+            Return strTemp
         End If
         If ComboBox_cmdLog.ForeColor = Color.Green Then
             ComboBox_cmdLog.ForeColor = Color.Black
@@ -40,8 +38,7 @@ Partial Public Class MainForm
             ComboBox_cmdLog.ForeColor = Color.Green
         End If
         str = strTemp
-        strr = strTemp
-        Return strr
+        Return strTemp
     End Function
     Public Sub setStopColor()
         Button_Sweep.BackColor = Color.Transparent

@@ -177,9 +177,8 @@ Partial Public Class MainForm
 
     Private Sub CheckBox_ScriptEdit_Click(sender As Object, e As EventArgs) Handles CheckBox_ScriptEdit.Click
         sender.Checked = False
-        Dim path = fileScript
         Try
-            Process.Start(path)
+            Process.Start(fileScript)
         Catch ex As Exception
         End Try
     End Sub
@@ -276,7 +275,7 @@ Partial Public Class MainForm
         ' Makes the idle timer blink the upgrade label for two ticks and restore the frequency
         ' display when the count reaches 1.
         Timer_Idle_delay = 2
-        Timer_Idle.Enabled = 1
+        Timer_Idle.Enabled = True
         CheckBox_FW_Download.Checked = False
         Label_FW_Upgrade.Text = "FW Upgrade completed !"
     End Sub
@@ -364,7 +363,6 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub txtStopFreqNorm_TextChanged(sender As Object, e As EventArgs) Handles txtStopFreqNorm.TextChanged, txtStartFreqNorm.TextChanged, txtStopFreqFast.TextChanged, txtStartFreqFast.TextChanged, txtFreqStep.TextChanged
-        Dim str = sender.text
     End Sub
 
     Private Sub txtFreqPoints_TextChanged(sender As Object, e As EventArgs) Handles txtFreqPoints.TextChanged

@@ -58,7 +58,7 @@ Module Protocol
         Else
             ' Gives -1 for four empty calls in a row, then 0 until data arrives. The counter is
             ' shared by all callers.
-            If lTimeout < CInt(4) Then
+            If lTimeout < 4 Then
                 lTimeout += 1
                 iReturn = -1
             Else
