@@ -188,7 +188,7 @@ Partial Public Class MainForm
         ' error.
         If frqStep > 0 Then ret = (frqStop - frqStart) / frqStep
         ret = Math.Round(ret)
-        If ret < 1 Or ret > 32768 Then
+        If ret < 1 Or ret > MAX_POINTS Then
             Label_points.Text = "Attention!Error in Freq. Settings=" + ret.ToString()
             Label_points.BackColor = Color.Red
         Else
