@@ -374,7 +374,7 @@ Partial Public Class MainForm
         RadioButton_List.Checked = True
         Return "LIST: SETUP" + params(dwellTimeList(), TextBox_numOfLists.Text)
     End Function
-    Public Function spdateSweepTimes(sender) As String
+    Public Function updateSweepTimes(sender) As String
         ' Pads to five digits, so "42" becomes "00042". CInt rounds fractional text and throws on
         ' non-numeric text.
         sender.Text = CInt(sender.Text).ToString("0000#")
@@ -444,7 +444,7 @@ Partial Public Class MainForm
         TextBox_Script.Clear()
     End Sub
 
-    Public Function checkeParamTime(sender, sender1) As Boolean
+    Public Function checkParamTime(sender, sender1) As Boolean
         Try
             sender.ForeColor = Color.Black
             ' Returns False only when sender1 is checked and the value is above 1. Unparsable text
@@ -463,9 +463,9 @@ Partial Public Class MainForm
         Label_param_dwellTimeNorm.Text = "S"
         Label_param_dwellTimeFast.Text = "S"
 
-        updatdeinfinit(RadioButton_infiniteList, TextBox_numOfLists)
-        updatdeinfinit(RadioButton_infiniteNorm, TextBox_numOfSweepsNorm)
-        updatdeinfinit(RadioButton_infiniteFast, TextBox_numOfSweepsFast)
+        updateInfinite(RadioButton_infiniteList, TextBox_numOfLists)
+        updateInfinite(RadioButton_infiniteNorm, TextBox_numOfSweepsNorm)
+        updateInfinite(RadioButton_infiniteFast, TextBox_numOfSweepsFast)
 
     End Sub
     ''' <summary>

@@ -11,7 +11,7 @@ Partial Class MainForm
     Private Const SOLLATIX_CFG As String = "E:\SOLLATIX\SOLLATIX-0520\src\config.h"
     Private Const SOLLATIX_VER As String = "C:\SOLLATIX\FW.txt"
     Private Const FOLDER_DBG As String = "E:\SOLLATIX\SOLLATIX-0520\Debug\"
-    Private Const FILE_SERC As String = "E:\SOLLATIX\SOLLATIX-0520\Debug\SOLLATIX-0520.srec"
+    Private Const FILE_SREC As String = "E:\SOLLATIX\SOLLATIX-0520\Debug\SOLLATIX-0520.srec"
     Private Const FILE_SREC0 As String = "E:\SOLLATIX\SOLLATIX-0520\Debug\FILE0000.srec"
     Private Const FILE_SREC1 As String = "E:\SOLLATIX\SOLLATIX-0520\Debug\FILE0001.srec"
     Private Const FILE_SREC2 As String = "E:\SOLLATIX\SOLLATIX-0520\Debug\FILE0002.srec"

@@ -144,7 +144,7 @@ Partial Public Class MainForm
     End Sub
 
 #Region "AutoSRec File"
-    Public Sub deletecFile(file As String)
+    Public Sub deleteFile(file As String)
         If System.IO.File.Exists(file) Then
             System.IO.File.Delete(file)
         End If
@@ -225,27 +225,27 @@ Partial Public Class MainForm
     End Function
 
     Sub renameSrecFile(ByVal fileDst As String)
-        deletecFile(FOLDER_DBG & fileDst)
-        System.IO.File.Move(FILE_SERC, FOLDER_DBG & fileDst)
+        deleteFile(FOLDER_DBG & fileDst)
+        System.IO.File.Move(FILE_SREC, FOLDER_DBG & fileDst)
     End Sub
 
     Function srecFileRd() As String
         Try
-            If Not System.IO.File.Exists(FILE_SERC) Then
+            If Not System.IO.File.Exists(FILE_SREC) Then
                 Return ""
             End If
             ' Any failure, such as a missing file or a short second line, returns "".
             ' srecFileUpdate then leaves every file as it is.
-            Return Split(System.IO.File.ReadAllText(FILE_SERC), vbCr)(1).Substring(5, 6)
+            Return Split(System.IO.File.ReadAllText(FILE_SREC), vbCr)(1).Substring(5, 6)
         Catch ex As Exception
             Return ""
         End Try
     End Function
 
     Sub deleteSrecFiles()
-        deletecFile(FILE_SREC0)
-        deletecFile(FILE_SREC1)
-        deletecFile(FILE_SREC2)
+        deleteFile(FILE_SREC0)
+        deleteFile(FILE_SREC1)
+        deleteFile(FILE_SREC2)
 
     End Sub
 #End Region
@@ -270,10 +270,10 @@ Partial Public Class MainForm
             ' splitSrecFile splits on "#" & vbCr.
             System.IO.File.WriteAllText(FILE_SREC0, fw_Version & "#" & vbCr & System.IO.File.ReadAllText(FILE_SREC1) & "#" & vbCr & System.IO.File.ReadAllText(FILE_SREC2))
             CompressFile(FOLDER_DBG, "FILE0000.srec")
-            deletecFile(FILE_SREC1)
-            deletecFile(FILE_SREC2)
+            deleteFile(FILE_SREC1)
+            deleteFile(FILE_SREC2)
             ' File.Move fails when the target exists, so the old package is removed first.
-            deletecFile(FILE_ZIP_APP)
+            deleteFile(FILE_ZIP_APP)
             System.IO.File.Move(FILE_ZIP_DBG, FILE_ZIP_APP)
             Return True
         Else
@@ -285,11 +285,11 @@ Partial Public Class MainForm
 
     Sub srecFileUpdate()
         If srecFileRd() = "200000" Then
-            deletecFile(FILE_SREC1)
+            deleteFile(FILE_SREC1)
             ' The build output is filed under FILE0001 or FILE0002 by its load address.
             renameSrecFile("FILE0001.srec")
         ElseIf srecFileRd() = "300000" Then
-            deletecFile(FILE_SREC2)
+            deleteFile(FILE_SREC2)
             renameSrecFile("FILE0002.srec")
         End If
     End Sub

@@ -224,13 +224,13 @@ Partial Public Class MainForm
     Private Sub RadioButton_infiniteList_CheckedChanged(sender As Object, e As EventArgs)
         sender.checked = Not sender.checked
     End Sub
-    Public Sub updatdeinfTrig(ByVal sender1 As Object, ByVal sender2 As Object)
+    Public Sub updateInfTrig(ByVal sender1 As Object, ByVal sender2 As Object)
         sender1.checked = False
         sender2.visible = True
         sender2.Text = "1"
     End Sub
 
-    Public Sub updatdeinfinit(ByVal sender1 As Object, ByVal sender2 As Object)
+    Public Sub updateInfinite(ByVal sender1 As Object, ByVal sender2 As Object)
         setSweepStop()
         ' A positive count switches to infinite, stored as "0", and hides the count box. Clicking
         ' again restores a count of 1.
@@ -244,14 +244,14 @@ Partial Public Class MainForm
         sender2.visible = Not sender1.checked
     End Sub
     Private Sub RadioButton_infiniteList_Click(sender As Object, e As EventArgs) Handles RadioButton_infiniteList.Click
-        updatdeinfinit(RadioButton_infiniteList, TextBox_numOfLists)
+        updateInfinite(RadioButton_infiniteList, TextBox_numOfLists)
     End Sub
     Private Sub RadioButton_infiniteNorm_Click(sender As Object, e As EventArgs) Handles RadioButton_infiniteNorm.Click
-        updatdeinfinit(RadioButton_infiniteNorm, TextBox_numOfSweepsNorm)
+        updateInfinite(RadioButton_infiniteNorm, TextBox_numOfSweepsNorm)
     End Sub
 
     Private Sub RadioButton_infiniteFast_Click(sender As Object, e As EventArgs) Handles RadioButton_infiniteFast.Click
-        updatdeinfinit(RadioButton_infiniteFast, TextBox_numOfSweepsFast)
+        updateInfinite(RadioButton_infiniteFast, TextBox_numOfSweepsFast)
     End Sub
     Public Function ReadALine(ByVal File_Path As String, ByVal TotalLine As Integer, ByVal Line2Read As Integer) As String
         ' Line2Read is zero-based and must be below TotalLine. Each call reads the whole file.

@@ -336,8 +336,8 @@ Partial Public Class MainForm
             Timer_Code.Enabled = True
             enableFrqDisplay(False)
             strCode = File.ReadAllText(strFile)
-            deletecFile("C:\SOLLATIX\FILE0001.srec")
-            deletecFile("C:\SOLLATIX\FILE0002.srec")
+            deleteFile("C:\SOLLATIX\FILE0001.srec")
+            deleteFile("C:\SOLLATIX\FILE0002.srec")
             ' Splits only on CRLF, so a file with bare LF line endings becomes one long line.
             arrayCode = Split(strCode, vbCrLf)
             LengthLines = arrayCode.Length
@@ -354,7 +354,7 @@ Partial Public Class MainForm
 
     Private Sub CheckBox_Revert_Click(sender As Object, e As EventArgs) Handles CheckBox_Revert.Click
         setTxData(addPrCmd(">"))
-        deletecFile(FILE_ZIP_APP)
+        deleteFile(FILE_ZIP_APP)
     End Sub
 
     Private Sub CheckBox_debug_Click(sender As Object, e As EventArgs) Handles CheckBox_debug.Click
