@@ -279,24 +279,24 @@ Partial Public Class MainForm
         ' Drops CR and turns every LF into CR LF before splitting, so replies ending in LF alone
         ' and in CR LF split the same way. NUL characters are removed.
         strRx = strRx.Replace(vbCr, "").Replace(ControlChars.Lf, vbNewLine).Replace(vbNullChar, "")
-        Dim txLines As String() = Split(strRx, vbNewLine)
-        If (txLines.Length > 0) Then
-            updateListBox(txLines)
+        Dim rxLines As String() = Split(strRx, vbNewLine)
+        If (rxLines.Length > 0) Then
+            updateListBox(rxLines)
         End If
     End Sub
     Public Sub updateRxData(str As String)
         Try
             ' Expects three '#'-separated fields. With fewer, indexing throws after the fields
             ' already present have been added. For example, "A#B" adds A and B and then stops.
-            Dim txCmd() As String = Split(str, "#")
-            If Not (txCmd(0) = "") Then
-                update_cmd(ComboBox_cmd_Rx, txCmd(0))
+            Dim rxCmd() As String = Split(str, "#")
+            If Not (rxCmd(0) = "") Then
+                update_cmd(ComboBox_cmd_Rx, rxCmd(0))
             End If
-            If Not (txCmd(1) = "") Then
-                update_cmd(ComboBox_cmd_Rx, txCmd(1))
+            If Not (rxCmd(1) = "") Then
+                update_cmd(ComboBox_cmd_Rx, rxCmd(1))
             End If
-            If Not (txCmd(2) = "") Then
-                update_cmd(ComboBox_cmd_Rx, txCmd(2))
+            If Not (rxCmd(2) = "") Then
+                update_cmd(ComboBox_cmd_Rx, rxCmd(2))
             End If
         Catch ex As Exception
         End Try
