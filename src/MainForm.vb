@@ -324,7 +324,7 @@ Partial Public Class MainForm
 
     End Function
     Public Function Rx_SPI() As String
-        Dim str As String = File.ReadAllText("C:\App\IO\Rx.txt")
+        Dim str As String = File.ReadAllText(Rx_FILE)
 
         Return HexToString(str)
     End Function
